@@ -94,7 +94,7 @@ Partial Class Form1
         Me.ComboBox2.BackColor = System.Drawing.Color.White
         Me.ComboBox2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox2.FormattingEnabled = True
-        Me.ComboBox2.Items.AddRange(New Object() {"Multi[7]"})
+        Me.ComboBox2.Items.AddRange(New Object() {"Multi[7]", "Multi5[Beta]", "Multi[6]", "Multi[2]", "Multi[3]"})
         Me.ComboBox2.Location = New System.Drawing.Point(12, 200)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(121, 22)
@@ -155,7 +155,7 @@ Partial Class Form1
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(283, 279)
+        Me.ClientSize = New System.Drawing.Size(283, 359)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.Button2)

@@ -223,7 +223,7 @@ Public Class Form1
                 Rename("DS2DAT4.DAT", "DS2DAT403.DAT")
                 Rename("DS2DAT5.DAT", "DS2DAT504.DAT")
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\EA Games\Dead Space 2", "Locale", "de")
-                My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\WEA Games\Dead Space 2", "Locale", "de")
+                My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\EA Games\Dead Space 2", "Locale", "de")
                 MsgBox("Language change in German", MsgBoxStyle.Information, "Info")
                 Me.Close()
                 Shell("deadspace2.exe", AppWinStyle.NormalFocus)
