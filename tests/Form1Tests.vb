@@ -174,7 +174,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub SaveAndLaunchMulti6EnglishStopsAtAMissingFileTheSecondTime()
+    Public Sub SaveAndLaunchMulti6EnglishStopsAtItsRenamesTheSecondTime()
         Click("Button2", "Multi[6]", "English")
         Dim again As New Form1()
         again.Show()
