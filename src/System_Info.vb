@@ -5,7 +5,11 @@ Public Class System_Info
     End Sub
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
-        ' Pressing Esc also runs this, as the form's CancelButton.
         Shell("Bin64\crysis2.exe")
+    End Sub
+
+    Private Sub System_Info_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        ' Esc dismisses the dialog without starting either executable.
+        If e.KeyCode = System.Windows.Forms.Keys.Escape Then Me.Close()
     End Sub
 End Class

@@ -152,6 +152,21 @@ Public Class Form1Tests
         Assert.True(Form.IsDisposed)
     End Sub
 
+    <Fact>
+    Public Sub SystemInfoEscStartsNothing()
+        Dim systemInfo As Form = Nothing
+        Click("Button2", "Multi5[Beta]", "English", Sub(dialog)
+                                                       ' Esc reaches the focused button as the message loop hands it on.
+                                                       systemInfo = dialog
+                                                       Dim focused = dialog.ActiveControl
+                                                       Dim key = Message.Create(focused.Handle, &H100, New IntPtr(Keys.Escape), IntPtr.Zero)
+                                                       If Not focused.PreProcessMessage(key) Then focused.WindowTarget.OnMessage(key)
+                                                   End Sub)
+        Assert.False(systemInfo.Visible)
+        Assert.False(Started("crysis2.exe"))
+        Assert.True(Form.IsDisposed)
+    End Sub
+
     <Theory>
     <InlineData("Multi[6]", "English", "en", "English(US)", "0,1,201,302,403,504")>
     <InlineData("Multi[6]", "German", "de", "German", "2,201,3,302,403,504")>
