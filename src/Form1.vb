@@ -84,10 +84,30 @@ Public Class Form1
         End If
     End Sub
     Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
-        If ComboBox2.Text = "Multi5[Beta]" Then
+        If ComboBox2.Text = "Multi[7]" Then
             ' Each version gets its own language list. Text is reset to English, which every list
-            ' holds, so ComboBox1 never keeps a language the new version lacks. Versions not
-            ' tested here leave the list as it was.
+            ' holds, so ComboBox1 never keeps a language the new version lacks.
+            ComboBox1.Items.Clear()
+            ComboBox1.Items.Add("English")
+            ComboBox1.Items.Add("German")
+            ComboBox1.Items.Add("Spanish")
+            ComboBox1.Items.Add("French")
+            ComboBox1.Items.Add("Italian")
+            ComboBox1.Items.Add("Polish")
+            ComboBox1.Items.Add("Russian")
+            ComboBox1.Text = "English"
+        End If
+        If ComboBox2.Text = "Multi[6]" Then
+            ComboBox1.Items.Clear()
+            ComboBox1.Items.Add("English")
+            ComboBox1.Items.Add("German")
+            ComboBox1.Items.Add("French")
+            ComboBox1.Items.Add("Russian")
+            ComboBox1.Items.Add("Spanish")
+            ComboBox1.Items.Add("Italian")
+            ComboBox1.Text = "English"
+        End If
+        If ComboBox2.Text = "Multi5[Beta]" Then
             ComboBox1.Items.Clear()
             ComboBox1.Items.Add("English")
             ComboBox1.Items.Add("German")

@@ -109,11 +109,14 @@ Public Class Form1Tests
     End Sub
 
     <Theory>
-    <InlineData("Multi5[Beta]", "English,German,French,Turkish,Spanish")>
-    <InlineData("Multi[2]", "English,French")>
-    <InlineData("Multi[3]", "English,German,Russian")>
-    Public Sub VersionChangeListsItsLanguages(version As String, languages As String)
-        Combo("ComboBox1").Text = "Russian"
+    <InlineData("Multi[7]", "Multi5[Beta]", "English,German,French,Turkish,Spanish")>
+    <InlineData("Multi[7]", "Multi[2]", "English,French")>
+    <InlineData("Multi[7]", "Multi[3]", "English,German,Russian")>
+    <InlineData("Multi[2]", "Multi[7]", "English,German,Spanish,French,Italian,Polish,Russian")>
+    <InlineData("Multi[2]", "Multi[6]", "English,German,French,Russian,Spanish,Italian")>
+    Public Sub VersionChangeListsItsLanguages(before As String, version As String, languages As String)
+        Combo("ComboBox2").Text = before
+        Combo("ComboBox1").Text = "French"
         Combo("ComboBox2").Text = version
         Assert.Equal(languages, String.Join(",", Combo("ComboBox1").Items.Cast(Of String)()))
         Assert.Equal("English", Combo("ComboBox1").Text)
