@@ -220,9 +220,10 @@ Public Class Form1
             If ComboBox2.Text = "Multi[6]" Then
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\EA Games\Dead Space 2", "Locale", "en")
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\EA Games\Dead Space 2", "Locale", "en")
-                ' Rename resolves both names against the current directory. It throws if the
-                ' source is missing or the target already exists, so choosing this language a
-                ' second time stops here.
+                ' Rename resolves both names against the current directory and throws if the
+                ' source is missing. A file set aside keeps its own number first in its new name,
+                ' so that RestoreDataFiles can give it back before the next language is applied.
+                RestoreDataFiles()
                 Rename("DS2DAT2.DAT", "DS2DAT201.DAT")
                 Rename("DS2DAT3.DAT", "DS2DAT302.DAT")
                 Rename("DS2DAT4.DAT", "DS2DAT403.DAT")
@@ -238,8 +239,9 @@ Public Class Form1
             If ComboBox2.Text = "Multi[6]" Then
                 ' The renames run before the registry writes. If one throws, the locale value
                 ' stays as it was, and renames already done are not undone.
-                Rename("DS2DAT0.DAT", "DS2DAT201.DAT")
-                Rename("DS2DAT1.DAT", "DS2DAT302.DAT")
+                RestoreDataFiles()
+                Rename("DS2DAT0.DAT", "DS2DAT001.DAT")
+                Rename("DS2DAT1.DAT", "DS2DAT102.DAT")
                 Rename("DS2DAT4.DAT", "DS2DAT403.DAT")
                 Rename("DS2DAT5.DAT", "DS2DAT504.DAT")
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\EA Games\Dead Space 2", "Locale", "de")
@@ -251,6 +253,7 @@ Public Class Form1
         End If
         If ComboBox1.Text = "French" Then
             If ComboBox2.Text = "Multi[6]" Then
+                RestoreDataFiles()
                 Rename("DS2DAT2.DAT", "DS2DAT201.DAT")
                 Rename("DS2DAT3.DAT", "DS2DAT302.DAT")
                 Rename("DS2DAT4.DAT", "DS2DAT403.DAT")
@@ -266,6 +269,7 @@ Public Class Form1
             If ComboBox2.Text = "Multi[6]" Then
                 ' The keys are written in the opposite order from the other blocks, and both views
                 ' still end up with the same value.
+                RestoreDataFiles()
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\EA Games\Dead Space 2", "Locale", "ru")
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\EA Games\Dead Space 2", "Locale", "ru")
                 MsgBox("Language change in Russian", MsgBoxStyle.Information, "Info")
@@ -275,10 +279,11 @@ Public Class Form1
         End If
         If ComboBox1.Text = "Spanish" Then
             If ComboBox2.Text = "Multi[6]" Then
-                Rename("DS2DAT0.DAT", "DS2DAT201.DAT")
-                Rename("DS2DAT1.DAT", "DS2DAT302.DAT")
-                Rename("DS2DAT2.DAT", "DS2DAT403.DAT")
-                Rename("DS2DAT3.DAT", "DS2DAT504.DAT")
+                RestoreDataFiles()
+                Rename("DS2DAT0.DAT", "DS2DAT001.DAT")
+                Rename("DS2DAT1.DAT", "DS2DAT102.DAT")
+                Rename("DS2DAT2.DAT", "DS2DAT203.DAT")
+                Rename("DS2DAT3.DAT", "DS2DAT304.DAT")
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\EA Games\Dead Space 2", "Locale", "ES")
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\EA Games\Dead Space 2", "Locale", "ES")
                 MsgBox("Language change in Spanish", MsgBoxStyle.Information, "Info")
@@ -288,10 +293,11 @@ Public Class Form1
         End If
         If ComboBox1.Text = "Italian" Then
             If ComboBox2.Text = "Multi[6]" Then
-                Rename("DS2DAT0.DAT", "DS2DAT201.DAT")
-                Rename("DS2DAT1.DAT", "DS2DAT302.DAT")
-                Rename("DS2DAT2.DAT", "DS2DAT403.DAT")
-                Rename("DS2DAT3.DAT", "DS2DAT504.DAT")
+                RestoreDataFiles()
+                Rename("DS2DAT0.DAT", "DS2DAT001.DAT")
+                Rename("DS2DAT1.DAT", "DS2DAT102.DAT")
+                Rename("DS2DAT2.DAT", "DS2DAT203.DAT")
+                Rename("DS2DAT3.DAT", "DS2DAT304.DAT")
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\EA Games\Dead Space 2", "Locale", "IT")
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\EA Games\Dead Space 2", "Locale", "IT")
                 MsgBox("Language change in Italian", MsgBoxStyle.Information, "Info")
@@ -344,6 +350,15 @@ Public Class Form1
                 Shell("deadspace2.exe", AppWinStyle.NormalFocus)
             End If
         End If
+    End Sub
+    ''' <summary>
+    ''' Gives each data file that an earlier "Multi[6]" run set aside its own name back, so that
+    ''' DS2DAT201.DAT becomes DS2DAT2.DAT again and every run starts from the full set.
+    ''' </summary>
+    Private Sub RestoreDataFiles()
+        For Each SetAside As String In IO.Directory.GetFiles(".", "DS2DAT?0?.DAT")
+            Rename(SetAside, "DS2DAT" & IO.Path.GetFileName(SetAside).Chars(6) & ".DAT")
+        Next
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Me.Close()

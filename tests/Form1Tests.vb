@@ -9,7 +9,7 @@ Public Class Form1Tests
     Private Const BulletStorm64 As String = "HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\BulletStorm"
     Private Const DeadSpace As String = "HKEY_LOCAL_MACHINE\SOFTWARE\EA Games\Dead Space 2"
     Private Const DeadSpace64 As String = "HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\EA Games\Dead Space 2"
-    Private ReadOnly Form As New Form1()
+    Private Form As New Form1()
     Private ReadOnly Game As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
 
     Shared Sub New()
@@ -172,11 +172,11 @@ Public Class Form1Tests
 
     <Theory>
     <InlineData("Multi[6]", "English", "en", "English(US)", "0,1,201,302,403,504")>
-    <InlineData("Multi[6]", "German", "de", "German", "2,201,3,302,403,504")>
+    <InlineData("Multi[6]", "German", "de", "German", "001,102,2,3,403,504")>
     <InlineData("Multi[6]", "French", "FR", "French", "0,1,201,302,403,504")>
     <InlineData("Multi[6]", "Russian", "ru", "Russian", "0,1,2,3,4,5")>
-    <InlineData("Multi[6]", "Spanish", "ES", "Spanish", "201,302,4,403,5,504")>
-    <InlineData("Multi[6]", "Italian", "IT", "Italian", "201,302,4,403,5,504")>
+    <InlineData("Multi[6]", "Spanish", "ES", "Spanish", "001,102,203,304,4,5")>
+    <InlineData("Multi[6]", "Italian", "IT", "Italian", "001,102,203,304,4,5")>
     <InlineData("Multi[2]", "English", "en", "English", "0,1,2,3,4,5")>
     <InlineData("Multi[2]", "French", "fr", "French", "0,1,2,3,4,5")>
     <InlineData("Multi[3]", "English", "en", "English", "0,1,2,3,4,5")>
@@ -186,19 +186,29 @@ Public Class Form1Tests
         Assert.Equal({"Language change in " & message}, Click("Button2", version, language))
         Assert.Equal(locale, Microsoft.Win32.Registry.GetValue(DeadSpace, "Locale", Nothing))
         Assert.Equal(locale, Microsoft.Win32.Registry.GetValue(DeadSpace64, "Locale", Nothing))
-        Assert.Equal(files, String.Join(",", IO.Directory.GetFiles(".", "DS2DAT*.DAT").Select(Function(f) IO.Path.GetFileNameWithoutExtension(f).Substring(6)).OrderBy(Function(f) f, StringComparer.Ordinal)))
+        Assert.Equal(files, DataFiles())
         Assert.True(Form.IsDisposed)
         Assert.True(Started("/deadspace2.exe"))
     End Sub
 
     <Fact>
-    Public Sub SaveAndLaunchMulti6EnglishStopsAtItsRenamesTheSecondTime()
-        Click("Button2", "Multi[6]", "English")
-        Dim again As New Form1()
-        again.Show()
-        CType(again.Controls("ComboBox2"), ComboBox).Text = "Multi[6]"
-        Assert.ThrowsAny(Of IO.IOException)(Sub() CType(again.Controls("Button2"), Button).PerformClick())
-        Assert.False(again.IsDisposed)
-        again.Dispose()
+    Public Sub SaveAndLaunchMulti6AgainGivesBackWhatTheLastRunSetAside()
+        For i = 0 To 5
+            IO.File.WriteAllText("DS2DAT" & i & ".DAT", CStr(i))
+        Next
+        For Each run In {"English:0,1,201,302,403,504", "German:001,102,2,3,403,504", "Russian:0,1,2,3,4,5"}
+            If Form.IsDisposed Then
+                Form = New Form1()
+                Form.Show()
+            End If
+            Assert.Single(Click("Button2", "Multi[6]", run.Split(":"c)(0)))
+            Assert.Equal(run.Split(":"c)(1), DataFiles())
+            Assert.All(IO.Directory.GetFiles(".", "DS2DAT*.DAT"), Sub(f) Assert.Equal(IO.Path.GetFileName(f).Substring(6, 1), IO.File.ReadAllText(f)))
+        Next
     End Sub
+
+    ''' <summary>The data files' numbers, in order.</summary>
+    Private Shared Function DataFiles() As String
+        Return String.Join(",", IO.Directory.GetFiles(".", "DS2DAT*.DAT").Select(Function(f) IO.Path.GetFileNameWithoutExtension(f).Substring(6)).OrderBy(Function(f) f, StringComparer.Ordinal))
+    End Function
 End Class
