@@ -15,8 +15,6 @@ Public Class Form1
     ''' version or language falls through every check and nothing is written.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim FileNumber As Integer = FreeFile()
-
         If ComboBox1.Text = "English" Then
             If ComboBox2.Text = "Multi[7]" Then
                 ' The value goes to both the Wow6432Node path and the plain path, so it is read
