@@ -23,8 +23,8 @@ Partial Class System_Info
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel
-        Me.OK_Button = New System.Windows.Forms.Button
-        Me.Cancel_Button = New System.Windows.Forms.Button
+        Me.Bin32_Button = New System.Windows.Forms.Button
+        Me.Bin64_Button = New System.Windows.Forms.Button
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
         Me.TableLayoutPanel1.SuspendLayout()
@@ -36,8 +36,8 @@ Partial Class System_Info
         Me.TableLayoutPanel1.ColumnCount = 2
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
-        Me.TableLayoutPanel1.Controls.Add(Me.Cancel_Button, 1, 0)
-        Me.TableLayoutPanel1.Controls.Add(Me.OK_Button, 0, 0)
+        Me.TableLayoutPanel1.Controls.Add(Me.Bin64_Button, 1, 0)
+        Me.TableLayoutPanel1.Controls.Add(Me.Bin32_Button, 0, 0)
         Me.TableLayoutPanel1.Location = New System.Drawing.Point(14, 51)
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
         Me.TableLayoutPanel1.RowCount = 1
@@ -45,24 +45,24 @@ Partial Class System_Info
         Me.TableLayoutPanel1.Size = New System.Drawing.Size(146, 31)
         Me.TableLayoutPanel1.TabIndex = 0
         '
-        'OK_Button
+        'Bin32_Button
         '
-        Me.OK_Button.Anchor = System.Windows.Forms.AnchorStyles.None
-        Me.OK_Button.Location = New System.Drawing.Point(3, 3)
-        Me.OK_Button.Name = "OK_Button"
-        Me.OK_Button.Size = New System.Drawing.Size(67, 25)
-        Me.OK_Button.TabIndex = 0
-        Me.OK_Button.Text = "32 bit"
+        Me.Bin32_Button.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.Bin32_Button.Location = New System.Drawing.Point(3, 3)
+        Me.Bin32_Button.Name = "Bin32_Button"
+        Me.Bin32_Button.Size = New System.Drawing.Size(67, 25)
+        Me.Bin32_Button.TabIndex = 0
+        Me.Bin32_Button.Text = "32 bit"
         '
-        'Cancel_Button
+        'Bin64_Button
         '
-        Me.Cancel_Button.Anchor = System.Windows.Forms.AnchorStyles.None
-        Me.Cancel_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.Cancel_Button.Location = New System.Drawing.Point(76, 3)
-        Me.Cancel_Button.Name = "Cancel_Button"
-        Me.Cancel_Button.Size = New System.Drawing.Size(67, 25)
-        Me.Cancel_Button.TabIndex = 1
-        Me.Cancel_Button.Text = "64 bit"
+        Me.Bin64_Button.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.Bin64_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.Bin64_Button.Location = New System.Drawing.Point(76, 3)
+        Me.Bin64_Button.Name = "Bin64_Button"
+        Me.Bin64_Button.Size = New System.Drawing.Size(67, 25)
+        Me.Bin64_Button.TabIndex = 1
+        Me.Bin64_Button.Text = "64 bit"
         '
         'Label1
         '
@@ -86,7 +86,7 @@ Partial Class System_Info
         '
         'System_Info
         '
-        Me.AcceptButton = Me.OK_Button
+        Me.AcceptButton = Me.Bin32_Button
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(172, 94)
@@ -108,8 +108,8 @@ Partial Class System_Info
 
     End Sub
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents OK_Button As System.Windows.Forms.Button
-    Friend WithEvents Cancel_Button As System.Windows.Forms.Button
+    Friend WithEvents Bin32_Button As System.Windows.Forms.Button
+    Friend WithEvents Bin64_Button As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
 

@@ -1,10 +1,10 @@
 Public Class System_Info
-    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+    Private Sub Bin32_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bin32_Button.Click
         ' Relative path resolves against the working directory, not this executable's folder.
         Shell("Bin32\crysis2.exe")
     End Sub
 
-    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
+    Private Sub Bin64_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bin64_Button.Click
         Shell("Bin64\crysis2.exe")
     End Sub
 

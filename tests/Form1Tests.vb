@@ -129,7 +129,7 @@ Public Class Form1Tests
     <InlineData("Spanish")>
     <InlineData("Turkish")>
     Public Sub SaveAndLaunchWritesTheMulti5LanguageFile(language As String)
-        Assert.Equal({"Language change in " & language}, Click("Button2", "Multi5[Beta]", language, Sub(dialog) Press(dialog, "Cancel_Button")))
+        Assert.Equal({"Language change in " & language}, Click("Button2", "Multi5[Beta]", language, Sub(dialog) Press(dialog, "Bin64_Button")))
         ' The language's data lands over its longer default data, whose end stays.
         Dim written = IO.File.ReadAllText("GameCrysis2/Localized/Default.lng")
         Assert.StartsWith(language & vbLf, written)
@@ -143,10 +143,10 @@ Public Class Form1Tests
         Dim systemInfo As Form = Nothing, started32 As Boolean, openAfter32 As Boolean
         Click("Button2", "Multi5[Beta]", "English", Sub(dialog)
                                                        systemInfo = dialog
-                                                       Press(dialog, "OK_Button")
+                                                       Press(dialog, "Bin32_Button")
                                                        started32 = Started("/Bin32/crysis2.exe")
                                                        openAfter32 = dialog.Visible
-                                                       Press(dialog, "Cancel_Button")
+                                                       Press(dialog, "Bin64_Button")
                                                    End Sub)
         Assert.True(started32)
         Assert.True(openAfter32)
